@@ -50,13 +50,13 @@ Partial Public Class mFrm顧客抽出一覧
 
     End Sub
 
-    Private Sub mfrm顧客抽出一覧_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub mfrm顧客抽出一覧_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The table handed out by dtbOutTable is disposed here, so callers should take what they
-        ' need before the form closes.
-        gDBTable.Dispose()
+        ' need before the form closes. It is still Nothing when the Load closed the form early.
+        gDBTable?.Dispose()
     End Sub
 
-    Private Sub mfrm顧客抽出一覧_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mfrm顧客抽出一覧_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         gstrMeVER = "Ver " & Me.ProductVersion
 
@@ -215,5 +215,104 @@ Partial Public Class mFrm顧客抽出一覧
 
 
     End Sub
+
+    Private Sub mfrm顧客抽出一覧_load_sub()
+        mstr項目定義_File = "\INI\顧客抽出一覧_項目定義.Xml"
+        Shift_JIS = System.Text.Encoding.GetEncoding("Shift_JIS")
+        serializer = New System.Xml.Serialization.XmlSerializer(GetType(XmlData))
+        ReDim mFkey(24)
+
+        lblTITLE.Text = gHeaderTitle
+        lblVer.Text = "(" & gstrMeVER & ")"
+
+        CntFP.mcntFP_Init()
+        CntFP.mcntFPintF_FUNC(0) = True
+        subFkey_Set(CntFP, F戻る, "戻る", Color.LightCoral, Color.Black)
+        subFkey_Set(CntFP, F確定, "確定", Color.WhiteSmoke, Color.DarkGreen)
+        subFkey_Set(CntFP, F中止, "再抽出", gcolB新規, gcolF新規)
+        subFkey_Set(CntFP, F印刷, "印刷", gcolB表示, gcolF表示)
+        subFkey_Set(CntFP, F即印刷, "即印刷", gcolB即印字, gcolF即印字)
+        subFkey_Set(CntFP, FＰＤＦ, "ＰＤＦ", gcolBＰＤＦ, gcolFＰＤＦ)
+        subFkey_Set(CntFP, FＣＳＶ, "通常ＣＳＶ", gcolBＣＳＶ, gcolFＣＳＶ)
+        subFkey_Set(CntFP, FDM印刷, "DM印刷", gcolB印字, gcolF印字)
+        subFkey_Set(CntFP, F全対象, "全対象", gcolB全対象, gcolF全対象)
+        subFkey_Set(CntFP, F全対外, "全対外", gcolB全対外, gcolF全対外)
+        subFkey_Set(CntFP, F指定対象, "指定対象", gcolB変更, gcolF変更)
+        subFkey_Set(CntFP, F設定, "設定", Color.LightGray, Color.Black)
+        subFkey_Set(CntFP, FCSV定義, "CSV定義", gcolB新規, gcolF新規)
+        subFkey_Set(CntFP, FCSV通常, "通常CSV", gcolB新規, gcolF新規)
+        If gintZenPoint = 1 Then
+            subFkey_Set(CntFP, FPClear, "前回ﾎﾟｲﾝﾄｸﾘｱ", gcolB削除, gcolF削除)
+            subFkey_Set(CntFP, FPBack, "ﾎﾟｲﾝﾄ戻し", gcolB削除, gcolF削除)
+        End If
+        subFkey_Set(CntFP, FMailCsv, "メールCSV", gcolBＣＳＶ, gcolFＣＳＶ)
+        ' Key 24 is turned on by the item definitions, only when item 42 is on.
+        CntFP.mcntFPintF_FUNC(FMailCsv) = False
+
+        subXml_抽出項目定義_Read()
+        For intI As Integer = 1 To 24
+            mFkey(intI) = CntFP.mcntFPintF_FUNC(intI)
+        Next
+        CntFP.cntsubFP_Disp(1)
+    End Sub
+
+    Private Sub subgdtbKMFP_Set()
+        If gdtbKMFP.Columns.Count = 0 Then
+            gdtbKMFP.Columns.Add("CCD", GetType(Long))
+            gdtbKMFP.Columns.Add("CD", GetType(Long))
+            gdtbKMFP.Columns.Add("POINT", GetType(Integer))
+            gdtbKMFP.Columns.Add("ZENPOINT", GetType(Integer))
+            gdtbKMFP.PrimaryKey = New DataColumn() {gdtbKMFP.Columns("CCD")}
+        End If
+    End Sub
+
+    '全ての店舗
+    Private ReadOnly Property DtbTenpo As DataTable
+        Get
+            If _dtbTenpo Is Nothing Then
+                _dtbTenpo = New DataTable
+                Dim cmd As New Oracle.DataAccess.Client.OracleCommand("SELECT CD, NM FROM TMF WHERE KAISYA = :KAISYA AND DELDATE = 0 ORDER BY CD", gcnnMate)
+                cmd.Parameters.Add(New Oracle.DataAccess.Client.OracleParameter("KAISYA", gintIni会社))
+                _dtbTenpo.Load(cmd.ExecuteReader())
+            End If
+            Return _dtbTenpo
+        End Get
+    End Property
+
+    Private Sub txtTenpo_Leave(sender As Object, e As EventArgs) Handles txtTenpo.Leave
+        Dim intTenpo As Integer
+        Integer.TryParse(txtTenpo.Text, intTenpo)
+        Dim drTenpo() As DataRow = DtbTenpo.Select("CD = " & intTenpo)
+        If drTenpo.Length = 0 Then
+            lblTenpoNM.Text = String.Empty
+            cboTenpo.SelectedIndex = -1
+        Else
+            lblTenpoNM.Text = drTenpo(0)("NM").ToString
+            cboTenpo.SelectedValue = drTenpo(0)("CD")
+        End If
+    End Sub
+
+    Private Sub mFrm顧客抽出一覧_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If blnShownFlag = False Then
+            blnShownFlag = True
+            gbxCSVType.Visible = gblnCsvType
+            lblCSVType.Visible = gblnCsvType
+            CntFP_cntFkey_Down(F中止)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs the extraction SQL into gDBTable and shows it; False when the SQL fails or nothing is
+    ''' shown.
+    ''' </summary>
+    Private Function fcGet_Exec(ByVal strSQL As String) As Boolean
+        If mintMODE = 1 AndAlso mintKMF_Max > 1000 Then
+            Return Fnc顧客複数抽出_main()
+        End If
+        If fncSQL_EXEC(gstrPGMID, strSQL) = False Then
+            Return False
+        End If
+        Return Fnc複数抽出_表示()
+    End Function
 
 End Class

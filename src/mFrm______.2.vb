@@ -381,6 +381,9 @@ Partial Public Class mFrm顧客抽出一覧
                 gintCSV定義OutType = 0
                 CntFP.mcntFPstrB_NAME(8) = "通常ＣＳＶ"
                 CntFP.cntsubFP_Disp(1)
+            Case F設定
+                Dim frmSet As New Frm顧客抽出一覧_設定
+                frmSet.ShowDialog()
         End Select
 
 

@@ -64,7 +64,7 @@ Partial Public Class mFrm顧客抽出一覧
         Me.lbl対象 = New System.Windows.Forms.Label
         Me.lblVer = New System.Windows.Forms.Label
         Me.cboTenpo = New System.Windows.Forms.ComboBox
-        Me.txtTenpo = New NnsTextBox.NnsTextBox
+        Me.txtTenpo = New WelvolorTextBox.WelvolorTextBox
         Me.lblTenpoNM = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.lblDM = New System.Windows.Forms.Label

@@ -1,6 +1,21 @@
 Module Mod顧客抽出一覧_Main
     Public Const gstrPGMID As String = "H1003MT"
 
+    Public Sub Main()
+        Application.Run(New mFrm顧客抽出一覧)
+    End Sub
+
+    ''' <summary>
+    ''' Turns key intKey of a key panel on with its name, caption and colours.
+    ''' </summary>
+    Public Sub subFkey_Set(ByVal cnt As cntFkeyPanel86.cntFkeyPanel86, ByVal intKey As Integer, ByVal strName As String, ByVal colB As Color, ByVal colF As Color)
+        cnt.mcntFPintF_FUNC(intKey) = True
+        cnt.mcntFPstrL_NAME(intKey) = "F" & intKey
+        cnt.mcntFPstrB_NAME(intKey) = strName
+        cnt.mcntFPcolBColor(intKey) = colB
+        cnt.mcntFPcolFColor(intKey) = colF
+    End Sub
+
     '***実行判定用フラグ***
     Public gbln強制終了 As Boolean              '強制終了
     Public gblnDBOpen As Boolean                '初期処理終了後はT

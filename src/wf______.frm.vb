@@ -257,9 +257,9 @@ Partial Public Class mFrm顧客抽出一覧
         C.Name = "DMFLG_A"
         C.DataPropertyName = "DMFLG_A"
         C.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic               '自動ソート設定
-        ' It is hidden and has zero width, but it is still bound, so DMFLG_A values stay available
-        ' in each row.
-        C.Width = 0                                                          '列横幅を設定
+        ' It is hidden and as narrow as a column can be, but it is still bound, so DMFLG_A values
+        ' stay available in each row. Mono refuses a width under MinimumWidth, which .NET raises to it.
+        C.Width = C.MinimumWidth                                             '列横幅を設定
         C.Visible = False
         C.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight           '右寄せ
 
