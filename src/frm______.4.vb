@@ -186,7 +186,7 @@ Partial Public Class mFrm顧客抽出一覧
             Else
                 strWhere = strWhere & " ????? BETWEEN " & mudt抽出条件.抽出リスト.FromData & " AND " & mudt抽出条件.抽出リスト.ToData
             End If
-            strSQL = strSQL & vbCrLf
+            strWhere = strWhere & vbCrLf
         End If
 
         If mudt抽出条件.誕生月.FromData <> 0 Or mudt抽出条件.誕生月.ToData <> 0 And mudt抽出条件.誕生月.ToData < 12 Then
@@ -218,7 +218,7 @@ Partial Public Class mFrm顧客抽出一覧
             Else
                 strWhere = strWhere & " SEX BETWEEN " & mudt抽出条件.性別.FromData & " AND " & mudt抽出条件.性別.ToData
             End If
-            strSQL = strSQL & vbCrLf
+            strWhere = strWhere & vbCrLf
         End If
 
         If mudt抽出条件.結婚.FromData <> 0 Or mudt抽出条件.結婚.ToData <> 0 And mudt抽出条件.結婚.ToData < 2 Then
@@ -261,9 +261,9 @@ Partial Public Class mFrm顧客抽出一覧
             If mudt抽出条件.DM発行.FromData = mudt抽出条件.DM発行.ToData Then
                 strWhere = strWhere & " DMFLG = " & mudt抽出条件.DM発行.FromData
             Else
-                strWhere = strWhere & " DMFLG " & mudt抽出条件.DM発行.FromData & " AND " & mudt抽出条件.DM発行.ToData
+                strWhere = strWhere & " DMFLG BETWEEN " & mudt抽出条件.DM発行.FromData & " AND " & mudt抽出条件.DM発行.ToData
             End If
-            strSQL = strSQL & vbCrLf
+            strWhere = strWhere & vbCrLf
         End If
 
         If mudt抽出条件.入会日付.FromData <> 0 Or mudt抽出条件.入会日付.ToData <> 0 And mudt抽出条件.入会日付.ToData < 99999999 Then
