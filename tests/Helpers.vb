@@ -91,7 +91,8 @@ Public Module Helpers
 
     ''' <summary>
     ''' Runs action while answering, in order, each modal form that opens; gives the texts of the
-    ''' message boxes answered.
+    ''' message boxes answered. An answer runs from the form's own message loop, so a dialog that it
+    ''' opens is answered in turn.
     ''' </summary>
     Public Function Answering(ByVal action As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
         Dim texts As New List(Of String)
@@ -104,7 +105,7 @@ Public Module Helpers
                                  known.Add(top)
                                  Dim fld = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                  If fld IsNot Nothing Then texts.Add(CStr(fld.GetValue(top)))
-                                 queue.Dequeue()(top)
+                                 top.BeginInvoke(queue.Dequeue(), top)
                              End Sub
         tmr.Start()
         Try
