@@ -11,7 +11,7 @@ Imports PdfSharp.Pdf
 Public Class mFrmRptPrint
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ppvPage As New PrintPreviewControl With {.Dock = DockStyle.Fill, .Zoom = 1.0}
+    Friend WithEvents ppvPage As New PrintPreviewControl With {.Dock = DockStyle.Fill}
     Friend WithEvents CntFP As New cntFkeyPanel86.cntFkeyPanel86 With {.Dock = DockStyle.Bottom, .Height = 91}
     Friend WithEvents pdcPage As New PrintDocument
 
@@ -21,7 +21,7 @@ Public Class mFrmRptPrint
     Private Const F印刷 As Integer = 12
 
     '印字項目　見出し, データ列, 幅, 位置, 書式
-    Private mstrHead As New List(Of String)
+    Friend mstrHead As New List(Of String)
     Private mstrData As New List(Of String)
     Private mintWidth As New List(Of Integer)
     Private mstrAlign As New List(Of String)
@@ -29,6 +29,7 @@ Public Class mFrmRptPrint
 
     Friend mintPageCount As Integer
     Private mintPage As Integer
+    Private mimgPage As List(Of Image)
 
     Public Sub New()
         Me.Text = gHeaderTitle
@@ -39,7 +40,6 @@ Public Class mFrmRptPrint
         Me.Controls.Add(ppvPage)
         Me.Controls.Add(CntFP)
         pdcPage.DocumentName = gHeaderTitle
-        pdcPage.DefaultPageSettings.Landscape = True
     End Sub
 
     Private Sub mFrmRptPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -114,7 +114,7 @@ Public Class mFrmRptPrint
             Case 2, 12
                 CntFP.mcntFPstrMsg = "印刷中・・・"
                 CntFP.cntsubFP_Disp(5)
-                pdcPage.Print()
+                subPrint()
                 Me.Close()
             Case 3, 13
                 CntFP.mcntFPstrMsg = "ＰＤＦ作成中・・・"
@@ -124,13 +124,29 @@ Public Class mFrmRptPrint
         End Select
     End Sub
 
-    '各ページを画像にしてＰＤＦの１ページずつに置く
-    Private Sub subPDF_Write(ByVal strFile As String)
+    '各ページを画像に
+    Private Function fncPage_Images() As PreviewPageInfo()
         Dim ctlPreview As New PreviewPrintController
         pdcPage.PrintController = ctlPreview
         pdcPage.Print()
+        Return ctlPreview.GetPreviewPageInfo()
+    End Function
+
+    ''' <summary>
+    ''' Sends the pages to the default printer as the images that the preview draws: Mono's
+    ''' printing misplaces text drawn straight on the printer.
+    ''' </summary>
+    Private Sub subPrint()
+        mimgPage = fncPage_Images().Select(Function(pgInfo) pgInfo.Image).ToList()
+        pdcPage.PrintController = New StandardPrintController
+        pdcPage.Print()
+        mimgPage = Nothing
+    End Sub
+
+    '各ページを画像にしてＰＤＦの１ページずつに置く
+    Private Sub subPDF_Write(ByVal strFile As String)
         Using pdf As New PdfDocument
-            For Each pgInfo In ctlPreview.GetPreviewPageInfo()
+            For Each pgInfo In fncPage_Images()
                 Dim page As PdfPage = pdf.AddPage()
                 page.Width = XUnit.FromPoint(pgInfo.PhysicalSize.Width * 72 / 100)
                 page.Height = XUnit.FromPoint(pgInfo.PhysicalSize.Height * 72 / 100)
@@ -151,6 +167,12 @@ Public Class mFrmRptPrint
     End Sub
 
     Private Sub pdcPage_PrintPage(sender As Object, e As PrintPageEventArgs) Handles pdcPage.PrintPage
+        If mimgPage IsNot Nothing Then
+            e.Graphics.DrawImage(mimgPage(mintPage), e.PageBounds)
+            mintPage += 1
+            e.HasMorePages = mintPage < mimgPage.Count
+            Return
+        End If
         Dim g As Graphics = e.Graphics
         Dim rc As Rectangle = e.MarginBounds
         Dim intC As Integer
@@ -158,7 +180,7 @@ Public Class mFrmRptPrint
         Dim sngScale As Single = Math.Min(1.0!, CSng(rc.Width / Math.Max(1, mintWidth.Sum())))
         Dim sngRowH As Single = (rc.Height - 40) / (gintLineOfPage + 2)
 
-        Using fntTitle As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold), fnt As New Font(FontFamily.GenericSansSerif, 8), pen As New Pen(Color.Black)
+        Using fntTitle As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold), fnt As New Font(FontFamily.GenericSansSerif, 7), pen As New Pen(Color.Black)
             g.DrawString(gHeaderTitle, fntTitle, Brushes.Black, rc.Left, rc.Top)
             Using sfR As New StringFormat With {.Alignment = StringAlignment.Far}
                 g.DrawString(Format(gintSTART_Date, "0000/00/00") & "   " & (mintPage + 1) & " / " & mintPageCount & " 頁", fnt, Brushes.Black, rc.Right, rc.Top, sfR)
@@ -172,14 +194,14 @@ Public Class mFrmRptPrint
                 For intC = 0 To mstrHead.Count - 1
                     Dim rcCell As New RectangleF(sngX, sngY, mintWidth(intC) * sngScale, sngRowH)
                     g.DrawRectangle(pen, rcCell.X, rcCell.Y, rcCell.Width, rcCell.Height)
-                    Using sf As New StringFormat With {.LineAlignment = StringAlignment.Center}
-                        If intR < 0 Then
-                            sf.Alignment = StringAlignment.Center
-                            g.DrawString(mstrHead(intC), fnt, Brushes.Black, rcCell, sf)
-                        Else
-                            sf.Alignment = If(mstrAlign(intC) = "RIGHT", StringAlignment.Far, If(mstrAlign(intC) = "CENTER", StringAlignment.Center, StringAlignment.Near))
-                            g.DrawString(fncCell_Text(gPrintDBTable.Rows(intRow), intC), fnt, Brushes.Black, rcCell, sf)
-                        End If
+                    ' Text is drawn at a point: Mono's printing loses text laid out in a rectangle.
+                    Dim strAlign As String = If(intR < 0, "CENTER", mstrAlign(intC))
+                    Using sf As New StringFormat With {.Alignment = If(strAlign = "RIGHT", StringAlignment.Far, If(strAlign = "CENTER", StringAlignment.Center, StringAlignment.Near))}
+                        Dim sngTextX As Single = If(strAlign = "RIGHT", rcCell.Right - 2, If(strAlign = "CENTER", rcCell.X + rcCell.Width / 2, rcCell.X + 2))
+                        Dim sngTextY As Single = rcCell.Y + (rcCell.Height - fnt.GetHeight(g)) / 2
+                        g.SetClip(rcCell)
+                        g.DrawString(If(intR < 0, mstrHead(intC), fncCell_Text(gPrintDBTable.Rows(intRow), intC)), fnt, Brushes.Black, sngTextX, sngTextY, sf)
+                        g.ResetClip()
                     End Using
                     sngX += rcCell.Width
                 Next
@@ -203,8 +225,10 @@ Public Class mFrmRptPrint
                     Return Format(gobj日付管理.mint年齢年, "0")
                 Case "TEL_REN", "KEI_REN"
                     Return If(CInt(dr(mstrData(intC))) = 9, "▲", "")
-                Case "TEL", "KEITAI"
-                    Return If(CInt(dr(mstrData(intC) & If(mstrData(intC) = "TEL", "_REN", "").Replace("KEITAI", "KEI_REN"))) = 1, "", Trim(dr(mstrData(intC)).ToString))
+                Case "TEL"
+                    Return If(CInt(dr("TEL_REN")) = 1, "", Trim(dr("TEL").ToString))
+                Case "KEITAI"
+                    Return If(CInt(dr("KEI_REN")) = 1, "", Trim(dr("KEITAI").ToString))
                 Case "DMFLG"
                     Return If(CInt(dr("DMFLG")) = 1, "X", If(CInt(dr("DMFLG")) = 2, "▲", ""))
                 Case "ADDR2"
@@ -233,8 +257,7 @@ Public Class mFrmRptPrint
             Case F次頁
                 ppvPage.StartPage = Math.Min(mintPageCount - 1, ppvPage.StartPage + 1)
             Case F印刷
-                pdcPage.PrintController = New StandardPrintController
-                pdcPage.Print()
+                subPrint()
         End Select
     End Sub
 

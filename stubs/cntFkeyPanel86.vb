@@ -19,8 +19,9 @@ Namespace cntFkeyPanel86
         Public mcntFPintPbar(1) As Integer
 
         Private ReadOnly cmdKey(24) As Button
-        Private ReadOnly lblMsg As New Label With {.Dock = DockStyle.Bottom, .Height = 18, .TextAlign = ContentAlignment.MiddleLeft}
-        Private ReadOnly pbar As New ProgressBar With {.Dock = DockStyle.Bottom, .Height = 8}
+        Private ReadOnly lblMsg As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleLeft}
+        Private ReadOnly pbar As New ProgressBar With {.Dock = DockStyle.Right, .Width = 160}
+        Private ReadOnly pnlMsg As New Panel With {.Dock = DockStyle.Bottom, .Height = 18}
 
         Public Sub New()
             For i = 1 To 24
@@ -28,8 +29,9 @@ Namespace cntFkeyPanel86
                 AddHandler cmdKey(i).Click, Sub(s, a) cntFkey_Down_Chk(CInt(CType(s, Button).Tag))
                 Controls.Add(cmdKey(i))
             Next
-            Controls.Add(pbar)
-            Controls.Add(lblMsg)
+            pnlMsg.Controls.Add(lblMsg)
+            pnlMsg.Controls.Add(pbar)
+            Controls.Add(pnlMsg)
             mcntFP_Init()
         End Sub
 
@@ -50,11 +52,8 @@ Namespace cntFkeyPanel86
         Public Sub cntsubFP_Disp(ByVal intMode As Integer)
             Select Case intMode
                 Case 1
-                    Dim w = Math.Max(ClientSize.Width \ 12, 20)
-                    Dim h = Math.Max((ClientSize.Height - lblMsg.Height - pbar.Height) \ 2, 20)
                     For i = 1 To 24
                         With cmdKey(i)
-                            .SetBounds(((i - 1) Mod 12) * w, ((i - 1) \ 12) * h, w, h)
                             .Text = mcntFPstrL_NAME(i) & vbCrLf & mcntFPstrB_NAME(i)
                             .BackColor = mcntFPcolBColor(i)
                             .ForeColor = mcntFPcolFColor(i)
@@ -68,6 +67,15 @@ Namespace cntFkeyPanel86
                     pbar.Value = Math.Min(Math.Max(mcntFPintPbar(1), 0), pbar.Maximum)
             End Select
             Refresh()
+        End Sub
+
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim w = Math.Max(ClientSize.Width \ 12, 20)
+            Dim h = Math.Max((ClientSize.Height - pnlMsg.Height) \ 2, 20)
+            For i = 1 To 24
+                cmdKey(i)?.SetBounds(((i - 1) Mod 12) * w, ((i - 1) \ 12) * h, w, h)
+            Next
         End Sub
 
         ''' <summary>Raises cntFkey_Down for an enabled key; a disabled key raises nothing.</summary>
