@@ -66,6 +66,7 @@ Public Module Helpers
         ReDim gudt帳票ヘッダー項目Data(4)
         ReDim mudt項目情報(44)
         gintCSV定義OutType = 0
+        gintCsvType = 0
         gblnNew = True
         gblnOutFlag = False
         gDBTable = Nothing
