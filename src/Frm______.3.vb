@@ -314,16 +314,16 @@ Partial Public Class mFrm顧客抽出一覧
 
         If blnFlag = True Then
             '抽出した顧客をコードの順に並べ替える
-            datatableView = gdtbYS_Table.DefaultView
+            datatableView = gdtbTeigiCSV.DefaultView
             ' Clone copies the schema only. Rows are imported in CD order.
-            newtable = gdtbYS_Table.Clone()
+            newtable = gdtbTeigiCSV.Clone()
             datatableView.Sort = "CD"
             For Each datatableViewRow In datatableView
                 newtable.ImportRow(datatableViewRow.Row)
             Next
 
-            gdtbYS_Table.Clear()
-            gdtbYS_Table = newtable
+            gdtbTeigiCSV.Clear()
+            gdtbTeigiCSV = newtable
 
             Exit Sub
         End If

@@ -108,21 +108,19 @@ Partial Public Class Frm顧客抽出一覧_定義
                 strFiele = System.IO.Path.GetFileNameWithoutExtension(gobjWriteFD.FileName)
                 If gobjCommDB.mstrCSV_Write_Name = Nothing Then '指定ファイル検索の場合
                 Else
-                    ' The dialog returns a full path, so the last backslash separates the folder
-                    ' from the file name.
-                    intPONT = .FileName.LastIndexOf("\")
-                    strname = .FileName.Substring(intPONT + 1)
+                    ' The dialog returns a full path; Path splits the folder from the file name.
+                    strname = System.IO.Path.GetFileName(.FileName)
                     ' Both sides are upper-cased, so the Like match ignores case. A name that
                     ' fails gets the "顧客抽出一覧_" prefix and is tested again. For example, "test.xml"
                     ' becomes "顧客抽出一覧_test.xml" and passes, while "test.txt" still fails and gives
                     ' status 3.
                     If strname.ToUpper Like gobjCommDB.mstrCSV_Write_Name.ToUpper Then
                     Else
-                        strname = "顧客抽出一覧_" & .FileName.Substring(intPONT + 1)
+                        strname = "顧客抽出一覧_" & System.IO.Path.GetFileName(.FileName)
                     End If
-                    strPath = .FileName.Substring(0, intPONT + 1)
+                    strPath = System.IO.Path.GetDirectoryName(.FileName)
                     If strname.ToUpper Like gobjCommDB.mstrCSV_Write_Name.ToUpper Then
-                        gobjCommDB.mstrCSV_Write_File_Name = strPath & strname
+                        gobjCommDB.mstrCSV_Write_File_Name = System.IO.Path.Combine(strPath, strname)
                     Else
                         MsgBox("顧客ＣＳＶ書出定義ファイル以外 : " & strname & " が選択されました。")
                         Fnc定義_write_File_Get = 3
@@ -348,8 +346,7 @@ Partial Public Class Frm顧客抽出一覧_定義
                 strFiele = System.IO.Path.GetFileNameWithoutExtension(gobjReadFD.FileName)
                 If gobjCommDB.mstrCSV_Raed_Name = Nothing Then '指定ファイル検索の場合
                 Else
-                    intPONT = .FileName.LastIndexOf("\")
-                    strname = .FileName.Substring(intPONT + 1)
+                    strname = System.IO.Path.GetFileName(.FileName)
                     ' No prefix is added on this side, so a non-matching name always gives status
                     ' 3.
                     If strname.ToUpper Like gobjCommDB.mstrCSV_Raed_Name.ToUpper Then

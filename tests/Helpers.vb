@@ -32,17 +32,18 @@ Public Module Helpers
 
     ''' <summary>
     ''' Company 1 with two stores and three customers (CD = CCD), all men: 101 and 103 take DMs, 102
-    ''' does not; 101 and 103 have a mobile mail; a deleted customer 104 and one of company 2.
+    ''' does not; 101 and 103 have a mobile mail; a deleted customer 104 and one of company 2. Blank
+    ''' text is NULL, as an Oracle server stores an empty text. They are stored out of code order.
     ''' </summary>
     Public Sub Customers()
         Sql("DELETE FROM KMF", "DELETE FROM SNAME", "DELETE FROM URTZM", "DELETE FROM URTZT", "DELETE FROM TMF",
             "INSERT INTO TMF (KAISYA, CD, NM, DELDATE) VALUES (1, 1, '本店', 0), (1, 2, '駅前店', 0)",
             "INSERT INTO KMF (KAISYA, CD, CCD, NM, KANA, ZIPCD, ADDR1, ADDR2, ADDR3, TEL, KEITAI, DMFLG, MAIL, MAIL1, POINT, ZENPOINT, TYMD, TANTO, TEL_REN, KEI_REN, UDATE, CHIKU, SEX, DELDATE) VALUES " &
-            "(1, 101, 101, '山田太郎', 'ﾔﾏﾀﾞﾀﾛｳ', '370-0001', '群馬県前橋市', '1-2-3', '', '027-111-1111', '090-1111-1111', 0, 'a@pc.jp', 'taro@mb.jp', 120, 0, 19800315, 1, 0, 9, 20261201, 10, 1, 0)," &
-            "(1, 102, 102, '青木花子', 'ｱｵｷﾊﾅｺ', '100-0001', '東京都千代田区', '4-5-6', '', '03-222-2222', '', 1, '', NULL, 50, 0, 19901120, 2, 9, 1, 20261110, 20, 1, 0)," &
-            "(1, 103, 103, '鈴木一郎', 'ｽｽﾞｷｲﾁﾛｳ', '060-0001', '北海道札幌市', '7-8', '', '011-333-3333', '', 0, '', 'ichiro@mb.jp', 0, 0, 0, 1, 1, 0, 0, 30, 1, 0)," &
-            "(1, 104, 104, '削除済', 'ｻｸｼﾞｮ', '200-0001', '', '', '', '', '', 0, '', '', 0, 0, 0, 1, 0, 0, 0, 0, 1, 20260101)," &
-            "(2, 201, 201, '他社', 'ﾀｼｬ', '300-0001', '', '', '', '', '', 0, '', '', 0, 0, 0, 1, 0, 0, 0, 0, 1, 0)")
+            "(1, 103, 103, '鈴木一郎', 'ｽｽﾞｷｲﾁﾛｳ', '060-0001', '北海道札幌市', '7-8', NULL, '011-333-3333', NULL, 0, NULL, 'ichiro@mb.jp', 0, 0, 0, 1, 1, 0, 0, 30, 1, 0)," &
+            "(1, 101, 101, '山田太郎', 'ﾔﾏﾀﾞﾀﾛｳ', '370-0001', '群馬県前橋市', '1-2-3', NULL, '027-111-1111', '090-1111-1111', 0, 'a@pc.jp', 'taro@mb.jp', 120, 0, 19800315, 1, 0, 9, 20261201, 10, 1, 0)," &
+            "(1, 102, 102, '青木花子', 'ｱｵｷﾊﾅｺ', '100-0001', '東京都千代田区', '4-5-6', NULL, '03-222-2222', NULL, 1, NULL, NULL, 50, 0, 19901120, 2, 9, 1, 20261110, 20, 1, 0)," &
+            "(1, 104, 104, '削除済', 'ｻｸｼﾞｮ', '200-0001', NULL, NULL, NULL, NULL, NULL, 0, NULL, NULL, 0, 0, 0, 1, 0, 0, 0, 0, 1, 20260101)," &
+            "(2, 201, 201, '他社', 'ﾀｼｬ', '300-0001', NULL, NULL, NULL, NULL, NULL, 0, NULL, NULL, 0, 0, 0, 1, 0, 0, 0, 0, 1, 0)")
     End Sub
 
     Public Sub SetOption(ByVal intSUB As Integer, ByVal decValue As Decimal, Optional ByVal strNM2 As String = "")

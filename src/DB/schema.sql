@@ -1,7 +1,7 @@
 -- The tables and columns that the program's SQL and the replacements in stubs/ use, for MariaDB.
 -- Codes, dates (yyyyMMdd), times (HHmmss) and amounts are numbers; the rest is text.
 
--- 顧客マスタ
+-- 顧客マスタ (no key: rows come back in the order they were stored, as from an Oracle heap table)
 CREATE TABLE IF NOT EXISTS KMF (
   KAISYA INT NOT NULL,
   CD BIGINT NOT NULL,
@@ -22,8 +22,7 @@ CREATE TABLE IF NOT EXISTS KMF (
   TEL_REN INT, KEI_REN INT, TAXKUBN INT, TAXCOMP INT,
   UKAICD VARCHAR(20), UTENCD VARCHAR(20), UTORICD VARCHAR(20), UKAINM VARCHAR(60), UTENNM VARCHAR(60),
   ULASTDATE INT, KEITAI_TYPE INT,
-  HENDATE INT, KOSDATE INT, KOSTIME INT, TNMTNO INT, PGMID VARCHAR(20),
-  PRIMARY KEY (KAISYA, CCD)
+  HENDATE INT, KOSDATE INT, KOSTIME INT, TNMTNO INT, PGMID VARCHAR(20)
 );
 
 -- 売上
