@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Frm顧客抽出一覧_設定
     Inherits System.Windows.Forms.Form
 

@@ -382,7 +382,8 @@ Partial Public Class mFrm顧客抽出一覧
                 CntFP.mcntFPstrB_NAME(8) = "通常ＣＳＶ"
                 CntFP.cntsubFP_Disp(1)
             Case F設定
-                Dim frmSet As New Frm顧客抽出一覧_設定
+                ' The designer leaves the form disabled, and a disabled form can't be shown modally.
+                Dim frmSet As New Frm顧客抽出一覧_設定 With {.Enabled = True}
                 frmSet.ShowDialog()
         End Select
 

@@ -1,6 +1,7 @@
 ' Replacement for the maker's DM label printing clsDM_print.mclsDM_PRINT, which can't be had: it
 ' prints one address label a customer on the default printer. Drawing the Japan Post customer
 ' barcode itself is out of its reach; mblnJPOSTBAR_OFF is kept but no barcode is drawn.
+Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
 Imports Oracle.DataAccess.Client
 
@@ -53,15 +54,19 @@ Namespace clsDM_print
             End Using
         End Sub
 
+        ''' <summary>
+        ''' One label a page: postal code and address, the name, and the printing store. The text is
+        ''' drawn as outlines, since Mono's printing misplaces text drawn as text.
+        ''' </summary>
         Private Sub PrintLabel(sender As Object, e As PrintPageEventArgs)
-            Dim y As Single = e.MarginBounds.Top
-            Using fnt As New Font("IPAGothic", 14), fntName As New Font("IPAGothic", 20)
-                For Each line In mLabels(mintPage).Take(3)
-                    e.Graphics.DrawString(line, fnt, Brushes.Black, e.MarginBounds.Left, y)
-                    y += fnt.GetHeight(e.Graphics) * 1.5!
+            Dim lines = mLabels(mintPage)
+            Using path As New GraphicsPath, family As New FontFamily("IPAGothic")
+                For i = 0 To 2
+                    path.AddString(lines(i), family, 0, 18, New PointF(e.MarginBounds.Left, e.MarginBounds.Top + i * 30), StringFormat.GenericDefault)
                 Next
-                e.Graphics.DrawString(mLabels(mintPage)(3), fntName, Brushes.Black, e.MarginBounds.Left + 40, y + 20)
-                If mstrTenpoNM <> "" Then e.Graphics.DrawString(mstrTenpoNM, fnt, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Bottom - 40)
+                path.AddString(lines(3), family, 0, 28, New PointF(e.MarginBounds.Left + 40, e.MarginBounds.Top + 120), StringFormat.GenericDefault)
+                If mstrTenpoNM <> "" Then path.AddString(mstrTenpoNM, family, 0, 18, New PointF(e.MarginBounds.Left, e.MarginBounds.Top + 200), StringFormat.GenericDefault)
+                e.Graphics.FillPath(Brushes.Black, path)
             End Using
             mintPage += 1
             e.HasMorePages = mintPage < mLabels.Count

@@ -161,3 +161,25 @@ Public Module ProcessExtensions
         Return p.ExitCode
     End Function
 End Module
+
+Public Module Printed
+    Public ReadOnly Folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    Public Function Files() As String()
+        Return If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), {})
+    End Function
+
+    Public Function Pages(ByVal file As String) As Integer
+        Return Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(file, Text.Encoding.ASCII), "/Type\s*/Page[^s]").Count
+    End Function
+
+    ''' <summary>Waits up to 30 seconds for cups-pdf to write a new file of the given page count.</summary>
+    Public Function WaitFor(ByVal before As String(), ByVal intPages As Integer) As Boolean
+        Dim wait = Stopwatch.StartNew()
+        Do While wait.ElapsedMilliseconds < 30000
+            Threading.Thread.Sleep(500)
+            If Files().Except(before).Any(Function(f) Pages(f) = intPages) Then Return True
+        Loop
+        Return False
+    End Function
+End Module

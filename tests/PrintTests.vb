@@ -49,15 +49,10 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintSendsThePagesToThePrinter()
-        Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
+        Dim before = Printed.Files()
         Dim frm = OpenList()
         Key(frm, F即印刷)
-        Dim wait = Stopwatch.StartNew()
-        Do While (Not Directory.Exists(folder) OrElse Directory.GetFiles(folder).Length = before) AndAlso wait.ElapsedMilliseconds < 30000
-            Threading.Thread.Sleep(500)
-        Loop
-        Assert.Equal(before + 1, Directory.GetFiles(folder).Length)
+        Assert.True(Printed.WaitFor(before, 1))
     End Sub
 
     <Fact>
