@@ -42,7 +42,12 @@ Public Class CsvTests
     Public Sub MailLayoutsWriteTheRowsWithAMail()
         SetOption(386, 1)
         SetOption(390, 2)
-        Dim lines = WriteCsv(Sub(f) AddHandler f.Shown, Sub() f.rbnCSV3.Checked = True)
+        Dim shown As Boolean
+        Dim lines = WriteCsv(Sub(f) AddHandler f.Shown, Sub()
+                                                            shown = f.gbxCSVType.Visible
+                                                            f.rbnCSV3.Checked = True
+                                                        End Sub)
+        Assert.True(shown)
         Assert.Equal({"ichiro@mb.jp,鈴木一郎,103", "taro@mb.jp,山田太郎,101", ""}, lines)
 
         File.Delete(mstrFile)

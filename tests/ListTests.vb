@@ -53,6 +53,7 @@ Public Class ListTests
     <Fact>
     Public Sub SortButtonsReorderAndRenumber()
         Dim frm = OpenList()
+        Assert.False(frm.gbxCSVType.Visible)
         Assert.Equal({103L, 102L, 101L}, Codes())
         frm.rbnフリガナ順.Checked = True
         Assert.Equal({102L, 103L, 101L}, Codes())
