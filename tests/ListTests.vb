@@ -40,6 +40,20 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub Mode1TakesMoreThan1000CodesInBatchesAndWarns()
+        Sql("INSERT INTO KMF (KAISYA, CD, CCD, NM, KANA, ZIPCD, DMFLG, DELDATE) " &
+            "SELECT 1, 1000 + seq, 1000 + seq, 'X', 'X', '999-9999', 0, 0 FROM seq_1_to_1001")
+        Dim texts As List(Of String) = Nothing
+        texts = Answering(Sub() OpenList(Sub(f)
+                                             f.mintMODE = 1
+                                             f.mlngKMF = Enumerable.Range(1001, 1001).Select(Function(c) CLng(c)).Concat({0L}).ToArray()
+                                             f.mintKMF_Max = 1001
+                                         End Sub), Yes)
+        Assert.Equal("抽出件数が１０００件を越えました。" & vbCrLf & "抽出件数：1001件です。表示に時間がかかります。" & vbCrLf & "処理を続けますか？", texts.Single())
+        Assert.Equal(1001, gDBTable.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub NothingFoundSaysSoAndCloses()
         Dim texts = Answering(Sub() OpenList(Sub(f)
                                                  f.mintMODE = 1
