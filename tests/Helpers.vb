@@ -125,6 +125,16 @@ Public Module Helpers
         Return Answering(Sub() frm.CntFP.cntFkey_Down_Chk(n), answers)
     End Function
 
+    ''' <summary>Chooses a range in the dialog of key 12 and presses its 決定.</summary>
+    Public Function Range(ByVal strFrom As String, ByVal strTo As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim dlg = CType(f, mFrm範囲指定)
+                   dlg.txtFrom.Text = strFrom
+                   dlg.txtTo.Text = strTo
+                   dlg.cmd選択.PerformClick()
+               End Sub
+    End Function
+
     Public ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
     Public ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
     Public ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No

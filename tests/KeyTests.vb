@@ -21,13 +21,7 @@ Public Class KeyTests
         Dim frm = OpenList()
         Assert.True(frm.CntFP.mcntFPintF_FUNC(FMailCsv))
         Key(frm, F全対外)
-        frm.dgvBody.Rows(0).Selected = True
-        frm.dgvBody.Rows(1).Selected = True
-        Key(frm, F指定対象, Sub(f)
-                              CType(f, mFrm範囲指定).txtFrom.Text = "1"
-                              CType(f, mFrm範囲指定).txtTo.Text = "2"
-                              CType(f, mFrm範囲指定).cmd選択.PerformClick()
-                          End Sub)
+        Key(frm, F指定対象, Range("1", "2"))
         Dim file = Path.Combine(mstrFolder, "mail.csv")
         Key(frm, FMailCsv, FileAs(file))
         Assert.Equal({"103,鈴木一郎,ichiro@mb.jp", ""}, ReadSJIS(file))
@@ -41,11 +35,7 @@ Public Class KeyTests
         SetOption(326, 1, mstrFolder)
         Dim frm = OpenList()
         Key(frm, F全対外)
-        Key(frm, F指定対象, Sub(f)
-                              CType(f, mFrm範囲指定).txtFrom.Text = "2"
-                              CType(f, mFrm範囲指定).txtTo.Text = "3"
-                              CType(f, mFrm範囲指定).cmd選択.PerformClick()
-                          End Sub)
+        Key(frm, F指定対象, Range("2", "3"))
         Key(frm, FPClear, No)
         Assert.Equal("101:120/0 102:50/0 103:0/0", Points())
 

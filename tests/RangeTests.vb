@@ -6,15 +6,6 @@ Public Class RangeTests
         Customers()
     End Sub
 
-    Private Shared Function Range(ByVal strFrom As String, ByVal strTo As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim dlg = CType(f, mFrm範囲指定)
-                   dlg.txtFrom.Text = strFrom
-                   dlg.txtTo.Text = strTo
-                   dlg.cmd選択.PerformClick()
-               End Sub
-    End Function
-
     <Fact>
     Public Sub TicksJustTheRowsInTheRange()
         Dim frm = OpenList()
