@@ -138,7 +138,8 @@ Namespace clsCommDB
         End Function
 
         ''' <summary>
-        ''' Asks for the file to write. Status 0 chosen, 1 cancelled, 2 path too long or not usable.
+        ''' Asks for the file to write and empties it. Status 0 chosen, 1 cancelled, 2 path too long or
+        ''' not usable, 3 not writable.
         ''' In the internal mode of a headquarters system (gint社内TS = 2) the file is the write
         ''' path and name as given, without asking.
         ''' </summary>
@@ -147,7 +148,7 @@ Namespace clsCommDB
             If gint社内TS = 2 Then
                 Directory.CreateDirectory(mstrCSV_Write_Path)
                 mstrCSV_Write_File_Name = Path.Combine(mstrCSV_Write_Path, mstrCSV_Write_Name)
-                mintCSV_Write_Status = 0
+                mintCSV_Write_Status = sfcFile_Empty()
                 Return
             End If
             Using sfd As New SaveFileDialog
@@ -167,9 +168,22 @@ Namespace clsCommDB
                 End If
                 mstrCSV_Write_File_Name = file
                 mstrCSV_Write_Path = Path.GetDirectoryName(file)
-                mintCSV_Write_Status = 0
+                mintCSV_Write_Status = sfcFile_Empty()
             End Using
         End Sub
+
+        ''' <summary>
+        ''' Empties the settled file, so the writes that follow start anew. 0, or 3 when it cannot be written.
+        ''' </summary>
+        Private Function sfcFile_Empty() As Integer
+            Try
+                File.WriteAllText(mstrCSV_Write_File_Name, "")
+                Return 0
+            Catch ex As Exception
+                psbログ出力ERR("clsCommDB", mstrCSV_Write_File_Name, ex)
+                Return 3
+            End Try
+        End Function
 
         ''' <summary>
         ''' Writes the text and a line break in Shift_JIS; a new file when blnAppend is False.

@@ -13,7 +13,7 @@ Public Class CsvTests
             "INSERT INTO URTZT (KAISYA, KYAKU, S_DATE, DELDATE, KUBN, DKUBN, DATA1) VALUES (1, 101, 20260501, 0, 1, 0, 2)")
     End Sub
 
-    ''' <summary>Opens the list, ticks rows 1 and 3 (103 and 101) and writes the CSV.</summary>
+    ''' <summary>Opens the list, ticks rows 1 and 3 (103 and 101) and writes the CSV, replacing the file.</summary>
     Private Function WriteCsv(Optional ByVal setup As Action(Of mFrm顧客抽出一覧) = Nothing) As String()
         Dim frm = OpenList(Sub(f)
                                f.Date_S = 20260101
@@ -23,7 +23,7 @@ Public Class CsvTests
         Key(frm, F全対外)
         frm.dgvBody.Rows(0).Selected = True
         frm.dgvBody.Rows(2).Selected = True
-        Key(frm, FＣＳＶ, FileAs(mstrFile))
+        Key(frm, FＣＳＶ, If(File.Exists(mstrFile), {FileAs(mstrFile), Ok}, {FileAs(mstrFile)}))
         Assert.Equal("ＣＳＶ書込みが完了しました。", frm.CntFP.mcntFPstrMsg)
         Return ReadSJIS(mstrFile)
     End Function
@@ -50,8 +50,7 @@ Public Class CsvTests
         Assert.True(shown)
         Assert.Equal({"ichiro@mb.jp,鈴木一郎,103", "taro@mb.jp,山田太郎,101", ""}, lines)
 
-        File.Delete(mstrFile)
-        SetOption(390, 0)
+        SetOption(390, 0)   ' written over the file above: only the new lines stay
         lines = WriteCsv(Sub(f) AddHandler f.Shown, Sub() f.rbnCSV2.Checked = True)
         Assert.Equal({"a@pc.jp", ""}, lines)
     End Sub
