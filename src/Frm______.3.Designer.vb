@@ -582,7 +582,7 @@ Partial Class Frm顧客抽出一覧_定義
         Me.TxtC13.NnsSelAll = True
         Me.TxtC13.Nnsﾏｲﾅｽ = False
         Me.TxtC13.Size = New System.Drawing.Size(36, 19)
-        Me.TxtC13.TabIndex = C_F確定
+        Me.TxtC13.TabIndex = 12
         Me.TxtC13.Tag = "0"
         Me.TxtC13.Text = "123"
         Me.TxtC13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right

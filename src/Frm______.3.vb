@@ -69,6 +69,7 @@ Partial Public Class mFrm顧客抽出一覧
             If .FncKMF_UpDate配列_顧客前POINT() = True Then
                 gtrnOracle.Commit()
             Else
+                gtrnOracle.Rollback()
                 FncKMFPc_Update_main = False
             End If
         End With
@@ -108,10 +109,10 @@ Partial Public Class mFrm顧客抽出一覧
             '単価情報取得
             Sub定義内容_Get()
             '抽出データを抽出
-            Sub顧客抽出_Teigi_Main()
+            blnCSV = Sub顧客抽出_Teigi_Main() AndAlso fncCSV_Write_Head定義()
 
             'ＣＳＶ書き込み
-            If fncCSV_Write_Head定義() Then
+            If blnCSV Then
                 ' Item lines are written only after the title and header rows succeed. The titles
                 ' and DATAnn columns come from Sub定義内容_Get, which has just run.
                 blnCSV = fncCSV_Write_Item定義()
@@ -193,6 +194,7 @@ Partial Public Class mFrm顧客抽出一覧
         Dim intLoop As Integer
         Dim strItem定義 As String = ""
         Dim strHeaderName As String
+        Dim strValue As String
 
         fncCSV_Write_Item定義 = True
 
@@ -212,9 +214,12 @@ Partial Public Class mFrm顧客抽出一覧
             For intItem = 1 To gintMax_colam
                 ' Format "00" makes the names match Sub定義内容_Get. Item 3 reads "DATA03".
                 strHeaderName = "DATA" & Format(intItem, "00")
-                ' CRLF is removed so one customer stays on one line. Every line ends with a comma,
+                ' Line breaks (CRLF or a lone LF) are removed so one customer stays on one line, and a
+                ' value holding a comma or a double quote is quoted. Every line ends with a comma,
                 ' including the last column.
-                strItem定義 = strItem定義 & Replace(drTeigi.Item(strHeaderName), vbCrLf, "").ToString & ","
+                strValue = Replace(Replace(drTeigi.Item(strHeaderName), vbCrLf, ""), vbLf, "").ToString
+                If strValue.Contains(",") OrElse strValue.Contains("""") Then strValue = """" & Replace(strValue, """", """""") & """"
+                strItem定義 = strItem定義 & strValue & ","
             Next
 
             bln = gobjCommDB.pfcCSV_Write_Item("H1003MT", True, strItem定義)
@@ -283,7 +288,7 @@ Partial Public Class mFrm顧客抽出一覧
 
     End Sub
 
-    Private Sub Sub顧客抽出_Teigi_Main()
+    Private Function Sub顧客抽出_Teigi_Main() As Boolean
         Dim blnFlag As Boolean
         Dim KMFROW As Integer
         Dim newtable As DataTable
@@ -308,10 +313,15 @@ Partial Public Class mFrm顧客抽出一覧
         ' More than 1,000 ticked codes are queried in batches of 1,000.
         If gintKMF_Max_Teigi > 1000 Then
             blnFlag = Fnc顧客複数抽出_Teigi()
-        Else
+        ElseIf gintKMF_Max_Teigi > 0 Then
             blnFlag = Fnc顧客抽出_Teigi(0, gintKMF_Max_Teigi - 1)
+        Else
+            ' With no ticked customer there is nothing to read; the CSV gets its title lines only.
+            Sub顧客抽出_Teigi_Main = True
+            Exit Function
         End If
 
+        Sub顧客抽出_Teigi_Main = blnFlag
         If blnFlag = True Then
             '抽出した顧客をコードの順に並べ替える
             datatableView = gdtbTeigiCSV.DefaultView
@@ -325,9 +335,9 @@ Partial Public Class mFrm顧客抽出一覧
             gdtbTeigiCSV.Clear()
             gdtbTeigiCSV = newtable
 
-            Exit Sub
+            Exit Function
         End If
-    End Sub
+    End Function
 
     Private Function Fnc顧客複数抽出_Teigi() As Boolean
 
@@ -430,6 +440,7 @@ Partial Public Class mFrm顧客抽出一覧
             FncSQL_EXEC_Teigi = True
 
         Catch objException As Exception
+            If drTeigi IsNot Nothing Then drTeigi.Close()
             ' The error is logged with its SQL. The function returns False and does not raise.
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
@@ -696,6 +707,7 @@ Partial Public Class mFrm顧客抽出一覧
             FncSQL_EXEC_複数抽出 = True
 
         Catch objException As Exception
+            If drTeigi IsNot Nothing Then drTeigi.Close()
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
 

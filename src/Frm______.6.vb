@@ -252,9 +252,9 @@ Partial Public Class Frm顧客抽出一覧_定義
         Dim strData As String = ""
         strData = gudt項目Data(intI).strDummy & ","
         strData = strData & gudt項目Data(intI).strName & ","
-        ' CInt throws on empty or non-numeric text, so every order box must hold a number before
-        ' saving. Format "000" pads to three digits, e.g. 5 gives "005".
-        strData = strData & Format(CInt(CType(gtxtC(intI), TextBox).Text), "000") & ","
+        ' Val reads an empty or non-numeric box as 0, not exported. Format "000" pads to three
+        ' digits, e.g. 5 gives "005".
+        strData = strData & Format(CInt(Val(CType(gtxtC(intI), TextBox).Text)), "000") & ","
         strData = strData & gudt項目Data(intI).strColamNM & ","
         strName = strData & ",,"
     End Sub
@@ -292,6 +292,7 @@ Partial Public Class Frm顧客抽出一覧_定義
                     Call sub定義_Disp()
 
                     Call sub処理開始()
+                    Fnc定義検索処理_Main = True
                 Case 1      'キャンセル
                     If .FncGET_MSG(21, 21) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1

@@ -284,13 +284,13 @@ Partial Public Class Frm顧客抽出一覧_定義
         CntFP.mcntFPcolBColor(9) = gcolB削除
         CntFP.mcntFPcolFColor(9) = gcolF削除
 
-        ' The F10 button sits in slot 5, and the key handler reacts to it under Case 5. Keep the
+        ' The F10 button sits in slot 10, and the key handler reacts to it under Case 10. Keep the
         ' two in step.
-        CntFP.mcntFPintF_FUNC(5) = True
-        CntFP.mcntFPstrL_NAME(5) = "F10"
-        CntFP.mcntFPstrB_NAME(5) = "初期化"
-        CntFP.mcntFPcolBColor(5) = Color.LightGray
-        CntFP.mcntFPcolFColor(5) = Color.Black
+        CntFP.mcntFPintF_FUNC(10) = True
+        CntFP.mcntFPstrL_NAME(10) = "F10"
+        CntFP.mcntFPstrB_NAME(10) = "初期化"
+        CntFP.mcntFPcolBColor(10) = Color.LightGray
+        CntFP.mcntFPcolFColor(10) = Color.Black
 
         CntFP.mcntFPintF_FUNC(C_F確定) = True
         CntFP.mcntFPstrL_NAME(C_F確定) = "F12"
@@ -367,7 +367,7 @@ Partial Public Class Frm顧客抽出一覧_定義
             Case 9
                 blnRtn = Fnc定義書出処理_Main()
                 Me.Refresh()
-            Case 5
+            Case 10
                 Call sub初期化_Disp()
                 Me.Refresh()
             Case 12
@@ -404,7 +404,14 @@ Partial Public Class Frm顧客抽出一覧_定義
         Fnc設定_Check = True
         gintMax_colam = 0
         ' Row 1 is left out of checking, display and copy-back: every loop here starts at 2. A 0
-        ' entry is never compared, so any number of items may be 0.
+        ' entry is never compared, so any number of items may be 0. A box that is empty or not a
+        ' number is refused first.
+        For intI = 2 To gintMAXCol
+            If Not IsNumeric(gtxtC(intI).Text) Then
+                MsgBox(glblM(intI).Text & "が、数値ではありません。", , "中止")
+                Return False
+            End If
+        Next
         For intI = 2 To gintMAXCol
 
             If CInt(gtxtC(intI).Text) <> 0 Then
@@ -463,7 +470,7 @@ Partial Public Class Frm顧客抽出一覧_定義
 
         Fkey(1) = True
         Fkey(3) = True
-        Fkey(5) = True
+        Fkey(10) = True
 
         Fkey(8) = True
         Fkey(9) = True
@@ -504,11 +511,11 @@ Partial Public Class Frm顧客抽出一覧_定義
     Private Sub subXml_CSV定義_Read(strFineName As String)
 
 
-        ' When gintSYS_TYPE is 1, the file under gstrIniCSV_READ_PATH is tried first, and
+        ' When gintSYS_TYPE is 1, the file of that name under gstrIniCSV_READ_PATH is tried first, and
         ' gstrAPL_PATH & mstrcsv定義_File is the fallback. For any other type, the path is used as
         ' given.
         If gobjCommDB.gintSYS_TYPE = 1 Then
-            mstrXmlcsv定義_File = gstrIniCSV_READ_PATH & strFineName
+            mstrXmlcsv定義_File = System.IO.Path.Combine(gstrIniCSV_READ_PATH, System.IO.Path.GetFileName(strFineName))
             If Not System.IO.File.Exists(mstrXmlcsv定義_File) Then
                 mstrXmlcsv定義_File = gstrAPL_PATH & mstrcsv定義_File
             End If

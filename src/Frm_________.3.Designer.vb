@@ -35,7 +35,7 @@ Partial Class Frm顧客抽出一覧_設定
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 573)
         Me.Controls.Add(Me.CntFP)
-        Me.Enabled = False
+        Me.Enabled = True
         Me.KeyPreview = True
         Me.Name = "Frm顧客抽出一覧_設定"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide

@@ -569,6 +569,7 @@ Partial Public Class mFrm顧客抽出一覧
             gDBTable.Load(rsTmp, LoadOption.OverwriteChanges)
             fncSQL_EXEC = True
         Catch ex
+            If rsTmp IsNot Nothing Then rsTmp.Close()
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
     End Function
@@ -591,6 +592,7 @@ Partial Public Class mFrm顧客抽出一覧
             dtbTable.Load(rsTmp, LoadOption.OverwriteChanges)
             FncSQL_EXEC_Datatable = True
         Catch ex
+            If rsTmp IsNot Nothing Then rsTmp.Close()
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
     End Function

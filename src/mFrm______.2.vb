@@ -93,6 +93,7 @@ Partial Public Class mFrm顧客抽出一覧
             System.IO.File.Copy(strOLDFileName, strNEWFileName, True)
         Catch ex As Exception
             MsgBox("データー転送できませんでした。")
+            FncRdp_File_Copy = False
             gobjCommDB.psbログ出力ERR("H1003MT", "," & "転送エラー" & "," & strOLDFileName & "," & strNEWFileName, Nothing)
         End Try
 
@@ -301,14 +302,14 @@ Partial Public Class mFrm顧客抽出一覧
 
                         Dim lngROWCNT As Integer = 0
 
-                        ' Rows matched by the range dialog are marked, but rows marked earlier are
-                        ' not cleared, so the label shows only this pass's matches.
+                        ' Rows matched by the range dialog are marked, and rows marked earlier are
+                        ' not cleared, so the label counts every marked row.
                         For Each dr As DataRow In gDBTable.AsEnumerable().Where(AddressOf works.qwery)
                             dr("SEL") = 1
                             lngROWCNT += 1
                         Next
 
-                        lbl対象.Text = lngROWCNT.ToString
+                        lbl対象.Text = gDBTable.AsEnumerable().Count(Function(dr) CInt(dr("SEL")) = 1).ToString
 
                     End If
                 End If
@@ -382,8 +383,7 @@ Partial Public Class mFrm顧客抽出一覧
                 CntFP.mcntFPstrB_NAME(8) = "通常ＣＳＶ"
                 CntFP.cntsubFP_Disp(1)
             Case F設定
-                ' The designer leaves the form disabled, and a disabled form can't be shown modally.
-                Dim frmSet As New Frm顧客抽出一覧_設定 With {.Enabled = True}
+                Dim frmSet As New Frm顧客抽出一覧_設定
                 frmSet.ShowDialog()
         End Select
 
@@ -478,10 +478,8 @@ Partial Public Class mFrm顧客抽出一覧
         If gintKMF_Max_DS > 1000 Then
             blnFLAG = Fnc顧客複数抽出_DS()
 
-        Else
-            ' With no checked rows this passes 0 and -1. The condition list then stays empty and
-            ' the query ends in an empty parenthesis, which Oracle rejects; the error is logged
-            ' and the table stays empty.
+        ElseIf gintKMF_Max_DS > 0 Then
+            ' With no checked rows nothing is queried, and the table stays empty.
             blnFLAG = Fnc顧客抽出_DS(0, gintKMF_Max_DS - 1)
 
         End If
@@ -667,6 +665,7 @@ Partial Public Class mFrm顧客抽出一覧
             FncSQL_EXEC_DS = True
 
         Catch oExcept As Exception
+            If rdOraDataReader IsNot Nothing Then rdOraDataReader.Close()
             ' On failure the SQL text is logged and False is returned without a message.
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
@@ -713,7 +712,7 @@ Partial Public Class mFrm顧客抽出一覧
         If gintKMF_Max_YS > 1000 Then
             blnFLAG = Fnc顧客複数抽出_YS()
 
-        Else
+        ElseIf gintKMF_Max_YS > 0 Then
             blnFLAG = Fnc顧客抽出_YS(0, gintKMF_Max_YS - 1)
 
         End If

@@ -81,9 +81,9 @@ Partial Public Class mFrm顧客抽出一覧
     '--------------------------------------------------------------------------------
     Public Function FncSQL_EXEC_YS(ByVal strPROGID As String, ByVal strSQL As String) As Boolean
         Dim FncRtn As Boolean = False
+        Dim OraDatReader As OracleDataReader
 
         Try
-            Dim OraDatReader As OracleDataReader
 
             With gcmdMate
                 .CommandText = strSQL
@@ -99,6 +99,7 @@ Partial Public Class mFrm顧客抽出一覧
             FncRtn = True
 
         Catch objException As Exception
+            If OraDatReader IsNot Nothing Then OraDatReader.Close()
             gobjCommDB.psbログ出力ERR(strPROGID, strSQL, Nothing)
         End Try
 
@@ -396,6 +397,7 @@ Partial Public Class mFrm顧客抽出一覧
 
 
                     If gobjCommDB.pfcCSV_Write_Item("H1003MT", True, strMsg) = False Then
+                        FncRtn = False
                         Exit For
                     End If
                 Next
@@ -457,6 +459,7 @@ Partial Public Class mFrm顧客抽出一覧
             If .FncKMF_UpDate配列_顧客前POINT = True Then
                 gtrnOracle.Commit()
             Else
+                gtrnOracle.Rollback()
                 FncRtn = False
             End If
         End With
@@ -560,6 +563,7 @@ Partial Public Class mFrm顧客抽出一覧
 
 
                     If gobjCommDB.pfcCSV_Write_Item("H1003MT", True, strMsg) = False Then
+                        FncRtn = False
                         Exit For
                     End If
                 Next

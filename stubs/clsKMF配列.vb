@@ -30,8 +30,8 @@ Namespace clsKMF配列
         End Sub
 
         ''' <summary>
-        ''' Updates the first gintMax customers by company and CCD; on a failure the transaction is
-        ''' rolled back and False returned.
+        ''' Updates the first gintMax customers by company and CCD; False on a failure, the caller
+        ''' rolling back its transaction.
         ''' </summary>
         Public Function FncKMF_UpDate配列_顧客前POINT() As Boolean
             Dim i As Integer
@@ -55,7 +55,6 @@ Namespace clsKMF配列
                 Return True
             Catch ex As Exception
                 If mobjcommDB IsNot Nothing Then mobjcommDB.psbログ出力ERR(If(mstrPGMID Is Nothing OrElse i > UBound(mstrPGMID), "", mstrPGMID(i)), "KMF UPDATE", ex)
-                mtrnOracle.Rollback()
                 Return False
             End Try
         End Function

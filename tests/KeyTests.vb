@@ -109,10 +109,10 @@ Public Class KeyTests
         Key(frm, FCSV定義, Sub(f)
                               Dim box = f.Controls.Find("TxtC05", True).Cast(Of TextBox).Single()
                               box.Text = "7"
-                              GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F10)})
+                              GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F5)})
                               kept = box.Text
                               Dim panel = CType(f, Frm顧客抽出一覧_定義).CntFP
-                              panel.Controls.OfType(Of Button).Single(Function(b) CInt(b.Tag) = 5).PerformClick()
+                              panel.Controls.OfType(Of Button).Single(Function(b) CInt(b.Tag) = 10).PerformClick()
                               cleared = box.Text
                               panel.cntFkey_Down_Chk(1)
                           End Sub)
