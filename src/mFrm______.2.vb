@@ -300,13 +300,10 @@ Partial Public Class mFrm顧客抽出一覧
                     works.frm = New mFrm範囲指定(dgvBody.RowCount) ' +20141007
                     If works.frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
-                        Dim lngROWCNT As Integer = 0
-
                         ' Rows matched by the range dialog are marked, and rows marked earlier are
                         ' not cleared, so the label counts every marked row.
                         For Each dr As DataRow In gDBTable.AsEnumerable().Where(AddressOf works.qwery)
                             dr("SEL") = 1
-                            lngROWCNT += 1
                         Next
 
                         lbl対象.Text = gDBTable.AsEnumerable().Count(Function(dr) CInt(dr("SEL")) = 1).ToString
