@@ -278,7 +278,7 @@ Partial Class Frm顧客抽出一覧_定義
         Me.lblM08.Location = New System.Drawing.Point(25, 264)
         Me.lblM08.Name = "lblM08"
         Me.lblM08.Size = New System.Drawing.Size(96, 15)
-        Me.lblM08.TabIndex = C_F確定
+        Me.lblM08.TabIndex = 12
         Me.lblM08.Tag = "0"
         Me.lblM08.Text = "名称 :"
         Me.lblM08.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -27,9 +27,7 @@ Partial Public Class Frm顧客抽出一覧_定義
         glblM(10) = lblM10
 
         glblM(11) = lblM11
-        ' Slot 12 is filled through C_F確定, which must equal 12. Otherwise lblM12 lands in another
-        ' slot and slot 12 stays empty.
-        glblM(C_F確定) = lblM12
+        glblM(12) = lblM12
         glblM(13) = lblM13
         glblM(14) = lblM14
         glblM(15) = lblM15
@@ -142,8 +140,7 @@ Partial Public Class Frm顧客抽出一覧_定義
         gtxtC(10) = TxtC10
 
         gtxtC(11) = TxtC11
-        ' Same rule as for the labels: C_F確定 must be 12, or TxtC12 lands in another slot.
-        gtxtC(C_F確定) = TxtC12
+        gtxtC(12) = TxtC12
         gtxtC(13) = TxtC13
         gtxtC(14) = TxtC14
         gtxtC(15) = TxtC15
@@ -260,37 +257,35 @@ Partial Public Class Frm顧客抽出一覧_定義
 
         CntFP.mcntFPintF_FUNC(0) = True
 
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F1"
-        CntFP.mcntFPstrB_NAME(1) = "戻る"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(C_F戻る) = True
+        CntFP.mcntFPstrL_NAME(C_F戻る) = "F1"
+        CntFP.mcntFPstrB_NAME(C_F戻る) = "戻る"
+        CntFP.mcntFPcolBColor(C_F戻る) = Color.LightCoral
+        CntFP.mcntFPcolFColor(C_F戻る) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(3) = True
-        CntFP.mcntFPstrL_NAME(3) = "F3"
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(C_F中止) = True
+        CntFP.mcntFPstrL_NAME(C_F中止) = "F3"
+        CntFP.mcntFPstrB_NAME(C_F中止) = "中止"
+        CntFP.mcntFPcolBColor(C_F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(C_F中止) = Color.Red
 
-        CntFP.mcntFPintF_FUNC(8) = True
-        CntFP.mcntFPstrL_NAME(8) = "F8"
-        CntFP.mcntFPstrB_NAME(8) = "読込"
-        CntFP.mcntFPcolBColor(8) = gcolB新規
-        CntFP.mcntFPcolFColor(8) = gcolF新規
+        CntFP.mcntFPintF_FUNC(C_F読込) = True
+        CntFP.mcntFPstrL_NAME(C_F読込) = "F8"
+        CntFP.mcntFPstrB_NAME(C_F読込) = "読込"
+        CntFP.mcntFPcolBColor(C_F読込) = gcolB新規
+        CntFP.mcntFPcolFColor(C_F読込) = gcolF新規
 
-        CntFP.mcntFPintF_FUNC(9) = True
-        CntFP.mcntFPstrL_NAME(9) = "F9"
-        CntFP.mcntFPstrB_NAME(9) = "書出"
-        CntFP.mcntFPcolBColor(9) = gcolB削除
-        CntFP.mcntFPcolFColor(9) = gcolF削除
+        CntFP.mcntFPintF_FUNC(C_F書出) = True
+        CntFP.mcntFPstrL_NAME(C_F書出) = "F9"
+        CntFP.mcntFPstrB_NAME(C_F書出) = "書出"
+        CntFP.mcntFPcolBColor(C_F書出) = gcolB削除
+        CntFP.mcntFPcolFColor(C_F書出) = gcolF削除
 
-        ' The F10 button sits in slot 10, and the key handler reacts to it under Case 10. Keep the
-        ' two in step.
-        CntFP.mcntFPintF_FUNC(10) = True
-        CntFP.mcntFPstrL_NAME(10) = "F10"
-        CntFP.mcntFPstrB_NAME(10) = "初期化"
-        CntFP.mcntFPcolBColor(10) = Color.LightGray
-        CntFP.mcntFPcolFColor(10) = Color.Black
+        CntFP.mcntFPintF_FUNC(C_F初期化) = True
+        CntFP.mcntFPstrL_NAME(C_F初期化) = "F10"
+        CntFP.mcntFPstrB_NAME(C_F初期化) = "初期化"
+        CntFP.mcntFPcolBColor(C_F初期化) = Color.LightGray
+        CntFP.mcntFPcolFColor(C_F初期化) = Color.Black
 
         CntFP.mcntFPintF_FUNC(C_F確定) = True
         CntFP.mcntFPstrL_NAME(C_F確定) = "F12"
@@ -353,24 +348,24 @@ Partial Public Class Frm顧客抽出一覧_定義
 
         Select Case e
 
-            Case 1
+            Case C_F戻る
                 ' Clearing the flag tells the caller that nothing was confirmed.
                 gblnSetFlag = False
                 Me.Close()
-            Case 3
+            Case C_F中止
                 ' This redisplays the last confirmed values from gudt項目Data, dropping any edits
                 ' made on screen since then.
                 Call sub定義_Disp()
-            Case 8
+            Case C_F読込
                 blnRtn = Fnc定義検索処理_Main()
                 Me.Refresh()
-            Case 9
+            Case C_F書出
                 blnRtn = Fnc定義書出処理_Main()
                 Me.Refresh()
-            Case 10
+            Case C_F初期化
                 Call sub初期化_Disp()
                 Me.Refresh()
-            Case 12
+            Case C_F確定
                 If Fnc設定_Check() = True Then
                     gblnSetFlag = True
                     Me.Close()
@@ -468,12 +463,12 @@ Partial Public Class Frm顧客抽出一覧_定義
     End Function
     Private Sub sub処理開始()
 
-        Fkey(1) = True
-        Fkey(3) = True
-        Fkey(10) = True
+        Fkey(C_F戻る) = True
+        Fkey(C_F中止) = True
+        Fkey(C_F初期化) = True
 
-        Fkey(8) = True
-        Fkey(9) = True
+        Fkey(C_F読込) = True
+        Fkey(C_F書出) = True
         Fkey(C_F確定) = True
 
         Call subFkey_Function()

@@ -168,9 +168,7 @@ Partial Public Class Frm顧客抽出一覧_定義
             Call SubXML_1line_Item(.Xmlメール1, 9)
             Call SubXML_1line_Item(.Xmlメール2, 10)
             Call SubXML_1line_Item(.Xml郵便, 11)
-            ' C_F確定 is 12, which is also the item number for 住所1 in this run of 2 to 82. Changing
-            ' that constant would change which item fills this field.
-            Call SubXML_1line_Item(.Xml住所1, C_F確定)
+            Call SubXML_1line_Item(.Xml住所1, 12)
             Call SubXML_1line_Item(.Xml住所2, 13)
             Call SubXML_1line_Item(.Xml住所3, 14)
             Call SubXML_1line_Item(.Xml顧客親, 15)

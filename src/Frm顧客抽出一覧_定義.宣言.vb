@@ -15,12 +15,12 @@ Partial Public Class Frm顧客抽出一覧_定義
     Dim Fkey(24) As Boolean
 
     ''' <summary>
-    ''' These hold key numbers 1, 3, 5, 8, 9 and 12. Numbers in between have no constant, so adding
+    ''' These hold key numbers 1, 3, 8, 9, 10 and 12. Numbers in between have no constant, so adding
     ''' an action means adding a constant here as well as handling its slot in Fkey.
     ''' </summary>
     Private Const C_F戻る As Integer = 1
     Private Const C_F中止 As Integer = 3
-    Private Const C_F初期化 As Integer = 5
+    Private Const C_F初期化 As Integer = 10
     Private Const C_F読込 As Integer = 8
     Private Const C_F書出 As Integer = 9
 

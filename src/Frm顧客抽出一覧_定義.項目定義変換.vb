@@ -148,9 +148,7 @@ Partial Public Class Frm顧客抽出一覧_定義
         strData = Split(mXmlcsv定義.Xml郵便, ",")
         Call sub各項目CSV定義変換処理(strData, 11)        '郵便番号
         strData = Split(mXmlcsv定義.Xml住所1, ",")
-        ' C_F確定 is 12, the same index the numbering pattern gives 住所１. Changing the constant moves
-        ' 住所１ to another slot and breaks the column-plus-one pattern.
-        Call sub各項目CSV定義変換処理(strData, C_F確定)        '住所１
+        Call sub各項目CSV定義変換処理(strData, 12)        '住所１
         strData = Split(mXmlcsv定義.Xml住所2, ",")
         Call sub各項目CSV定義変換処理(strData, 13)        '住所２
         strData = Split(mXmlcsv定義.Xml住所3, ",")

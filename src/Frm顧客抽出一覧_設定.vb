@@ -12,17 +12,17 @@ Public Class Frm顧客抽出一覧_設定
             .mcntFP_Init()
 
             .mcntFPintF_FUNC(0) = True
-            .mcntFPintF_FUNC(1) = True        'F1
-            .mcntFPstrL_NAME(1) = "F1"
-            .mcntFPstrB_NAME(1) = "終了"
-            .mcntFPcolBColor(1) = Color.LightCoral
-            .mcntFPcolFColor(1) = Color.Black
+            .mcntFPintF_FUNC(F終了) = True        'F1
+            .mcntFPstrL_NAME(F終了) = "F1"
+            .mcntFPstrB_NAME(F終了) = "終了"
+            .mcntFPcolBColor(F終了) = Color.LightCoral
+            .mcntFPcolFColor(F終了) = Color.Black
 
-            .mcntFPintF_FUNC(3) = True        'F3
-            .mcntFPstrL_NAME(3) = "F3"
-            .mcntFPstrB_NAME(3) = "中止"
-            .mcntFPcolBColor(3) = Color.LightPink
-            .mcntFPcolFColor(3) = Color.Red
+            .mcntFPintF_FUNC(F中止) = True        'F3
+            .mcntFPstrL_NAME(F中止) = "F3"
+            .mcntFPstrB_NAME(F中止) = "中止"
+            .mcntFPcolBColor(F中止) = Color.LightPink
+            .mcntFPcolFColor(F中止) = Color.Red
 
             .mcntFPintF_FUNC(F実行) = True        'F12
             .mcntFPstrL_NAME(F実行) = "F12"
@@ -35,7 +35,7 @@ Public Class Frm顧客抽出一覧_設定
         For intI = 1 To 24
             Fkey(intI) = CntFP.mcntFPintF_FUNC(intI)
         Next
-        CntFP.cntsubFP_Disp(Me.F終了)
+        CntFP.cntsubFP_Disp(1)
         ' Runs after the panel setup. Any password other than the supervisor value closes the
         ' form.
         Call sub処理開始()
@@ -53,7 +53,7 @@ Public Class Frm顧客抽出一覧_設定
             Case e = F終了
                 Me.Close()
             Case e = F中止
-            Case e = Me.F実行
+            Case e = F実行
         End Select
     End Sub
 

@@ -171,7 +171,7 @@ Partial Public Class mFrm顧客抽出一覧
 
         Select Case e
 
-            Case 1
+            Case F戻る
                 ' The connection is closed only when the open flag is set.
                 If gblnDBOpen = True Then
                     gobjCommDB.mcnnMate.Close()
@@ -179,7 +179,7 @@ Partial Public Class mFrm顧客抽出一覧
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 gblnOutFlag = False : Me.Close()
 
-            Case 3
+            Case F中止
                 'データーの作成 
                 gDBTable = Nothing
                 ' A fresh table keeps rows from a previous extraction from mixing with the new
@@ -196,7 +196,7 @@ Partial Public Class mFrm顧客抽出一覧
                     CntFP.Focus()
                 End If
 
-            Case 5
+            Case F印刷
                 Call SubSELECTION_Syori()
                 ' List type 1 first loads the chosen customers' addresses and totals and prints
                 ' with type 11. Other list types print with type 1 without that load.
@@ -216,7 +216,7 @@ Partial Public Class mFrm顧客抽出一覧
                 gPrintDBTable = Nothing
                 frm = Nothing
 
-            Case 6
+            Case F即印刷
                 Call SubSELECTION_Syori()
                 If gintListType = 1 Then
                     Call Sub顧客抽出_DS_Main()
@@ -232,7 +232,7 @@ Partial Public Class mFrm顧客抽出一覧
                 gPrintDBTable = Nothing
                 frm = Nothing
 
-            Case 7
+            Case FＰＤＦ
                 Call SubSELECTION_Syori()
                 intRow = subPDFFile_Out()
                 ' Rendering happens only when the save dialog status was 0.
@@ -251,7 +251,7 @@ Partial Public Class mFrm顧客抽出一覧
                     frm = Nothing
                 End If
 
-            Case 8
+            Case FＣＳＶ
                 ' Mode 0 writes the normal CSV. List type 1 loads the address data first and list
                 ' type 2 loads the YS data first. Mode 1 writes the defined-layout CSV set up
                 ' under key 17.
@@ -273,12 +273,12 @@ Partial Public Class mFrm顧客抽出一覧
                 End Select
 
 
-            Case 9
+            Case FDM印刷
                 Call SubSELECTION_Syori()
                 gDMTable = New DataTable
                 Call subDM出力処理()
                 gPrintDBTable = Nothing
-            Case 10
+            Case F全対象
                 For intRow = 0 To dgvBody.RowCount - 1
 
                     dgvBody.Rows(intRow).Cells("対象").Value = True
@@ -286,14 +286,14 @@ Partial Public Class mFrm顧客抽出一覧
                 Next
                 ' Checking every row makes the target count equal to the extracted count.
                 lbl対象.Text = lbl抽出.Text
-            Case 11
+            Case F全対外
                 For intRow = 0 To dgvBody.RowCount - 1
 
                     dgvBody.Rows(intRow).Cells("対象").Value = False
 
                 Next
                 lbl対象.Text = "0"
-            Case 12
+            Case F指定対象
                 If dgvBody.ColumnCount > 0 Then
 
                     Dim works As New wk
@@ -313,12 +313,12 @@ Partial Public Class mFrm顧客抽出一覧
 
             ' Highlighted rows are folded into the selection before the form closes with the
             ' output flag set.
-            Case 2
+            Case F確定
                 Call SubSELECTION_Syori()
                 gblnOutFlag = True
                 Me.Close()
 
-            Case 24
+            Case FMailCsv
                 Dim sfd As New SaveFileDialog
                 With sfd
                     .Title = "メール用ＣＳＶファイルへの保存"
@@ -346,19 +346,19 @@ Partial Public Class mFrm顧客抽出一覧
                     Me.Cursor = Cursors.Default
                 End If
 
-            Case 21
+            Case FPClear
                 ' Keys 21 and 22 act only when gintZenPoint is 1.
                 If gintZenPoint = 1 Then
                     Call Sub前回ポイント_Clear_Main()
                 End If
 
 
-            Case 22
+            Case FPBack
                 If gintZenPoint = 1 Then
                     Call Sub前回ポイント_Back_Main()
                 End If
 
-            Case 17
+            Case FCSV定義
                 Dim frmTeigi As New Frm顧客抽出一覧_定義
                 With frmTeigi
                     .ShowDialog()
@@ -366,18 +366,18 @@ Partial Public Class mFrm顧客抽出一覧
                     ' force.
                     If .gblnSetFlag = True Then
                         gintCSV定義OutType = 1
-                        CntFP.mcntFPstrB_NAME(8) = "定義ＣＳＶ"
+                        CntFP.mcntFPstrB_NAME(FＣＳＶ) = "定義ＣＳＶ"
                         CntFP.cntsubFP_Disp(1)
                     Else
                         gintCSV定義OutType = 0
-                        CntFP.mcntFPstrB_NAME(8) = "通常ＣＳＶ"
+                        CntFP.mcntFPstrB_NAME(FＣＳＶ) = "通常ＣＳＶ"
                         CntFP.cntsubFP_Disp(1)
                     End If
                 End With
                 frmTeigi = Nothing
-            Case 18
+            Case FCSV通常
                 gintCSV定義OutType = 0
-                CntFP.mcntFPstrB_NAME(8) = "通常ＣＳＶ"
+                CntFP.mcntFPstrB_NAME(FＣＳＶ) = "通常ＣＳＶ"
                 CntFP.cntsubFP_Disp(1)
             Case F設定
                 Dim frmSet As New Frm顧客抽出一覧_設定

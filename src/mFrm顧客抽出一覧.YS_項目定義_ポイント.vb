@@ -254,11 +254,11 @@ Partial Public Class mFrm顧客抽出一覧
             Call sub各項目定義変換処理(strXmlData, 44)
         End If
 
-        ' When entry 42 is enabled, function key 24 is switched on in both mFkey and the key
-        ' panel, so mFkey must have an upper bound of at least 24.
-        If mudt項目情報(42).blnFlag Then
-            mFkey(24) = True
-            CntFP.mcntFPintF_FUNC(24) = True
+        ' When the mail entry is enabled, the mail CSV key is switched on in both mFkey and the
+        ' key panel, so mFkey must have an upper bound of at least FMailCsv.
+        If mudt項目情報(C_携帯ﾒｰﾙ).blnFlag Then
+            mFkey(FMailCsv) = True
+            CntFP.mcntFPintF_FUNC(FMailCsv) = True
         End If
     End Sub
 
