@@ -1,7 +1,7 @@
 Partial Public Class Frm顧客抽出一覧_定義
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm顧客抽出一覧_変更_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm顧客抽出一覧_定義_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         '初期処理
         Me.ControlBox = False
         ' The control box is hidden, so the form can only be left through F1 or F12, which both
@@ -241,7 +241,7 @@ Partial Public Class Frm顧客抽出一覧_定義
 
     End Sub
 
-    Private Sub Frm顧客抽出一覧_変更_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub Frm顧客抽出一覧_定義_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Dim intI As Integer
 
         '初期処理
@@ -311,7 +311,7 @@ Partial Public Class Frm顧客抽出一覧_定義
     End Sub
 
 
-    Private Sub Frm顧客抽出一覧_変更_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Frm顧客抽出一覧_定義_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F12 Then
             ' Keys.F1 is 112, so subtracting 111 gives 1 for F1 through 12 for F12.
             Call CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
@@ -339,7 +339,7 @@ Partial Public Class Frm顧客抽出一覧_定義
 
     End Sub
 
-    Private Sub Frm顧客抽出一覧_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub Frm顧客抽出一覧_定義_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
 
     End Sub
 
@@ -503,19 +503,19 @@ Partial Public Class Frm顧客抽出一覧_定義
 
     Private Sub ChkSyobetu_CheckedChanged(sender As System.Object, e As System.EventArgs)
     End Sub
-    Private Sub subXml_CSV定義_Read(strFineName As String)
+    Private Sub subXml_CSV定義_Read(strFileName As String)
 
 
         ' When gintSYS_TYPE is 1, the file of that name under gstrIniCSV_READ_PATH is tried first, and
         ' gstrAPL_PATH & mstrcsv定義_File is the fallback. For any other type, the path is used as
         ' given.
         If gobjCommDB.gintSYS_TYPE = 1 Then
-            mstrXmlcsv定義_File = System.IO.Path.Combine(gstrIniCSV_READ_PATH, System.IO.Path.GetFileName(strFineName))
+            mstrXmlcsv定義_File = System.IO.Path.Combine(gstrIniCSV_READ_PATH, System.IO.Path.GetFileName(strFileName))
             If Not System.IO.File.Exists(mstrXmlcsv定義_File) Then
                 mstrXmlcsv定義_File = gstrAPL_PATH & mstrcsv定義_File
             End If
         Else
-            mstrXmlcsv定義_File = strFineName
+            mstrXmlcsv定義_File = strFileName
         End If
 
         Dim objStreamReader As System.IO.StreamReader

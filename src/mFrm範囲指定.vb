@@ -16,22 +16,22 @@ Public Class mFrm範囲指定
     Private Shared ReadOnly RangeNgMessage As String = "範囲が正しくありません"
 
     ''' <summary>
-    ''' 範囲の開始値未満への加算回数
+    ''' 範囲の開始値
     ''' </summary>
     Private _fromValue As Long
 
     ''' <summary>
-    ''' 範囲の終了値超過への加算回数
+    ''' 範囲の終了値
     ''' </summary>
     Private _toValue As Long
 
     ''' <summary>
-    ''' 初期表示、クリア時に表示する範囲の終了値超過への加算回数
+    ''' 初期表示、クリア時に表示する範囲の終了値
     ''' </summary>
     Private _DefaultToValue As Integer
 
     ''' <summary>
-    ''' 範囲の開始値未満への加算回数を取得します
+    ''' 範囲の開始値を取得します
     ''' </summary>
     Public Property FromValue() As Long
         Get
@@ -46,7 +46,7 @@ Public Class mFrm範囲指定
     End Property
 
     ''' <summary>
-    ''' 範囲の終了値超過への加算回数を取得します
+    ''' 範囲の終了値を取得します
     ''' </summary>
     Public Property ToValue() As Long
         Get
@@ -61,7 +61,7 @@ Public Class mFrm範囲指定
     ''' <summary>
     ''' <see cref="mFrm範囲指定"/>のインスタンスを初期化します
     ''' </summary>
-    ''' <param name="toValue">範囲の終了値超過への加算回数に設定する初期値</param>
+    ''' <param name="toValue">範囲の終了値に設定する初期値</param>
     Public Sub New(ByVal toValue As Integer)
         Me.InitializeComponent()
 
@@ -139,21 +139,21 @@ Public Class mFrm範囲指定
     ''' <summary>
     ''' ボタンがクリックされたときイベントを処理する
     ''' </summary>
-    Private Sub cmdExit_Click1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
+    Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         Me.Exited()
     End Sub
 
     ''' <summary>
     ''' ボタンがクリックされたときイベントを処理する
     ''' </summary>
-    Private Sub cmdClear_Click1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdクリア.Click
+    Private Sub cmdクリア_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdクリア.Click
         Me.Cleared()
     End Sub
 
     ''' <summary>
     ''' ボタンがクリックされたときイベントを処理する
     ''' </summary>
-    Private Sub cmdSelect_Click1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd選択.Click
+    Private Sub cmd選択_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd選択.Click
         Me.Selected()
     End Sub
 

@@ -5,7 +5,7 @@ Partial Public Class mFrm顧客抽出一覧
 
     Private Sub SubgdtbDS_Table_Set()
 
-        Dim strPRIMARYKEY(0) As DataColumn
+        Dim colPRIMARYKEY(0) As DataColumn
         ' Clear removes rows but keeps the columns, so on later calls the check below skips and
         ' the schema built on the first call stays.
         gdtbDS_Table.Clear()
@@ -13,12 +13,12 @@ Partial Public Class mFrm顧客抽出一覧
         If gdtbDS_Table.Columns.Count = 0 Then
 
             '会員番号
-            strPRIMARYKEY(0) = gdtbDS_Table.Columns.Add("CD", GetType(Long))
+            colPRIMARYKEY(0) = gdtbDS_Table.Columns.Add("CD", GetType(Long))
             gdtbDS_Table.Columns("CD").DefaultValue = 0
 
             ' CD is the primary key, so adding a second row with the same CD throws
             ' ConstraintException.
-            gdtbDS_Table.PrimaryKey = strPRIMARYKEY
+            gdtbDS_Table.PrimaryKey = colPRIMARYKEY
 
             '担当者コード
             gdtbDS_Table.Columns.Add("TANTO", GetType(Integer))
@@ -93,15 +93,15 @@ Partial Public Class mFrm顧客抽出一覧
         ' Same rule as the DS table: rows are cleared on each call, and the columns are built only
         ' once.
         gdtbYS_Table.Clear()
-        Dim strPRIMARYKEY(0) As DataColumn
+        Dim colPRIMARYKEY(0) As DataColumn
 
         If gdtbYS_Table.Columns.Count = 0 Then
 
             '会員番号
-            strPRIMARYKEY(0) = gdtbYS_Table.Columns.Add("CD", GetType(Long))
+            colPRIMARYKEY(0) = gdtbYS_Table.Columns.Add("CD", GetType(Long))
             gdtbYS_Table.Columns("CD").DefaultValue = 0
             ' CD is the primary key here too; duplicate customer numbers are rejected.
-            gdtbYS_Table.PrimaryKey = strPRIMARYKEY
+            gdtbYS_Table.PrimaryKey = colPRIMARYKEY
 
             '氏名
             gdtbYS_Table.Columns.Add("NM", GetType(String)).DefaultValue = ""

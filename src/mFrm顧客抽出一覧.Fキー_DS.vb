@@ -12,7 +12,7 @@ Partial Public Class mFrm顧客抽出一覧
 
         FncCSV_Write_Item_YS = True
         Dim intCNT As Integer
-        Dim blnTief As Boolean
+        Dim blnAppend As Boolean
         Dim drData As DataRow
 
         Dim strOutLine As String
@@ -30,10 +30,10 @@ Partial Public Class mFrm顧客抽出一覧
         For intCNT = 0 To gdtbYS_Table.Rows.Count - 1
             Select Case intCNT
                 Case 0
-                    blnTief = False
+                    blnAppend = False
 
                 Case Else
-                    blnTief = True
+                    blnAppend = True
 
             End Select
 
@@ -68,7 +68,7 @@ Partial Public Class mFrm顧客抽出一覧
             strOutLine = strOutLine & """" & gFncバイトカット(Trim(drData("TEL")) & Space(12), 12) & ""","
             strOutLine = strOutLine & """" & gFncバイトカット(Trim(drData("ZIPCD")) & Space(8), 8) & """"
 
-            If gobjCommDB.pfcCSV_Write_Item("H1003MT", blnTief, strOutLine) = False Then
+            If gobjCommDB.pfcCSV_Write_Item("H1003MT", blnAppend, strOutLine) = False Then
                 Call gobjCommDB.FncGET_MSG(20, 0)
                 MsgBox("ＣＳＶ書込み　" & gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "エラー") : FncCSV_Write_Item_YS = False
                 Exit For
@@ -296,13 +296,13 @@ Partial Public Class mFrm顧客抽出一覧
             Case F指定対象
                 If dgvBody.ColumnCount > 0 Then
 
-                    Dim works As New wk
-                    works.frm = New mFrm範囲指定(dgvBody.RowCount) ' +20141007
-                    If works.frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    Dim 範囲条件 As New 範囲指定条件
+                    範囲条件.frm = New mFrm範囲指定(dgvBody.RowCount) ' +20141007
+                    If 範囲条件.frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
                         ' Rows matched by the range dialog are marked, and rows marked earlier are
                         ' not cleared, so the label counts every marked row.
-                        For Each dr As DataRow In gDBTable.AsEnumerable().Where(AddressOf works.qwery)
+                        For Each dr As DataRow In gDBTable.AsEnumerable().Where(AddressOf 範囲条件.Fnc範囲内)
                             dr("SEL") = 1
                         Next
 

@@ -372,7 +372,7 @@ Partial Public Class mFrm顧客抽出一覧
         Dim i As Integer
         Dim strMsg As String
         Dim drowA As DataRow
-        Dim StrDim As String
+        Dim strHead As String
 
         With gobjCommDB
 
@@ -380,10 +380,10 @@ Partial Public Class mFrm顧客抽出一覧
             ' yyyyMMdd_HHmmss_ポイント戻し, so runs in different seconds write separate backups.
             .mstrCSV_Write_File_Name = gstrZenPointCSV & "\" & Format(Now(), "yyyyMMdd") & "_" & Format(Now(), "HHmmss") & "_ポイント戻し"
 
-            StrDim = "CCD" & "," & "CD" & "," & "POINT" & "," & "ZENPOINT"
+            strHead = "CCD" & "," & "CD" & "," & "POINT" & "," & "ZENPOINT"
 
 
-            If gobjCommDB.pfcCSV_Write_Item("H1003MT", False, StrDim) = True Then
+            If gobjCommDB.pfcCSV_Write_Item("H1003MT", False, strHead) = True Then
 
                 For i = 0 To gdtbKMFP.Rows.Count - 1
                     drowA = gdtbKMFP.Rows(i)
@@ -543,15 +543,15 @@ Partial Public Class mFrm顧客抽出一覧
         Dim i As Integer
         Dim strMsg As String
         Dim drowA As DataRow
-        Dim StrDim As String
+        Dim strHead As String
         With gobjCommDB
 
             .mstrCSV_Write_File_Name = gstrZenPointCSV & "\" & Format(Now(), "yyyyMMdd") & "_" & Format(Now(), "HHmmss") & "_ポイントクリアー"
 
-            StrDim = "CCD" & "," & "CD" & "," & "POINT" & "," & "ZENPOINT"
+            strHead = "CCD" & "," & "CD" & "," & "POINT" & "," & "ZENPOINT"
 
 
-            If gobjCommDB.pfcCSV_Write_Item("H1003MT", False, StrDim) = True Then
+            If gobjCommDB.pfcCSV_Write_Item("H1003MT", False, strHead) = True Then
 
                 For i = 0 To gdtbKMFP.Rows.Count - 1
                     drowA = gdtbKMFP.Rows(i)
