@@ -83,8 +83,6 @@ Partial Public Class Frm顧客抽出一覧_定義
     ''' </summary>
     Private Function Fnc定義_write_File_Get() As Integer
         '正常 0      アーカイブ  1       ファイル存在なし 2
-        Dim intPONT As Integer
-        Dim strFiele As String
         Dim strname As String
         Dim strPath As String
         Fnc定義_write_File_Get = 0
@@ -105,7 +103,6 @@ Partial Public Class Frm顧客抽出一覧_定義
                 .Filter = "ファイル(" & gobjCommDB.mstrCSV_Write_Name & ")|" & gobjCommDB.mstrCSV_Write_Name '合致したファイルを表示
             End If
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                strFiele = System.IO.Path.GetFileNameWithoutExtension(gobjWriteFD.FileName)
                 If gobjCommDB.mstrCSV_Write_Name = Nothing Then '指定ファイル検索の場合
                 Else
                     ' The dialog returns a full path; Path splits the folder from the file name.
@@ -252,7 +249,7 @@ Partial Public Class Frm顧客抽出一覧_定義
         strData = strData & gudt項目Data(intI).strName & ","
         ' Val reads an empty or non-numeric box as 0, not exported. Format "000" pads to three
         ' digits, e.g. 5 gives "005".
-        strData = strData & Format(CInt(Val(CType(gtxtC(intI), TextBox).Text)), "000") & ","
+        strData = strData & Format(CInt(Val(gtxtC(intI).Text)), "000") & ","
         strData = strData & gudt項目Data(intI).strColamNM & ","
         strName = strData & ",,"
     End Sub
@@ -320,8 +317,6 @@ Partial Public Class Frm顧客抽出一覧_定義
     ''' </summary>
     Private Function fnc定義_Read_File_Get() As Integer
         '正常 0      アーカイブ  1       ファイル存在なし 2
-        Dim intPONT As Integer
-        Dim strFiele As String
         Dim strname As String
         fnc定義_Read_File_Get = 0
 
@@ -342,7 +337,6 @@ Partial Public Class Frm顧客抽出一覧_定義
             .ShowReadOnly = True
             .ReadOnlyChecked = True
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                strFiele = System.IO.Path.GetFileNameWithoutExtension(gobjReadFD.FileName)
                 If gobjCommDB.mstrCSV_Raed_Name = Nothing Then '指定ファイル検索の場合
                 Else
                     strname = System.IO.Path.GetFileName(.FileName)

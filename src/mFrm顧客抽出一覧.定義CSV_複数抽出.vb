@@ -600,7 +600,6 @@ Partial Public Class mFrm顧客抽出一覧
         Dim rwKMF As DataRow
         Dim bLastFlag As Boolean = False
 
-        Dim dtncnt As Decimal = 0
         Dim strMSG As String
         Dim strSort As String
 
@@ -615,7 +614,6 @@ Partial Public Class mFrm顧客抽出一覧
         Me.Refresh()
 
         dgvBody.Visible = False
-        dtncnt = gDBTable.Rows.Count
 
         '件数が０の場合
         If gDBTable.Rows.Count = 0 Then
