@@ -109,7 +109,7 @@ Partial Public Class mFrm顧客抽出一覧
             '単価情報取得
             Sub定義内容_Get()
             '抽出データを抽出
-            blnCSV = Sub顧客抽出_Teigi_Main() AndAlso fncCSV_Write_Head定義()
+            blnCSV = Fnc顧客抽出_Teigi_Main() AndAlso fncCSV_Write_Head定義()
 
             'ＣＳＶ書き込み
             If blnCSV Then
@@ -288,7 +288,7 @@ Partial Public Class mFrm顧客抽出一覧
 
     End Sub
 
-    Private Function Sub顧客抽出_Teigi_Main() As Boolean
+    Private Function Fnc顧客抽出_Teigi_Main() As Boolean
         Dim blnFlag As Boolean
         Dim KMFROW As Integer
         Dim newtable As DataTable
@@ -317,11 +317,11 @@ Partial Public Class mFrm顧客抽出一覧
             blnFlag = Fnc顧客抽出_Teigi(0, gintKMF_Max_Teigi - 1)
         Else
             ' With no ticked customer there is nothing to read; the CSV gets its title lines only.
-            Sub顧客抽出_Teigi_Main = True
+            Fnc顧客抽出_Teigi_Main = True
             Exit Function
         End If
 
-        Sub顧客抽出_Teigi_Main = blnFlag
+        Fnc顧客抽出_Teigi_Main = blnFlag
         If blnFlag = True Then
             '抽出した顧客をコードの順に並べ替える
             datatableView = gdtbTeigiCSV.DefaultView
@@ -434,7 +434,7 @@ Partial Public Class mFrm顧客抽出一覧
             End With
             drTeigi = gcmdMate.ExecuteReader
             ' Each batch adds its rows to gdtbTeigiCSV. The table is cleared once, before the
-            ' batches, in Sub顧客抽出_Teigi_Main.
+            ' batches, in Fnc顧客抽出_Teigi_Main.
             gdtbTeigiCSV.Load(drTeigi, LoadOption.PreserveChanges)
 
             FncSQL_EXEC_Teigi = True
